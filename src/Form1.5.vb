@@ -458,8 +458,8 @@ Partial Public Class Form1
                 Settings1.Default.Ch3BUSensor = ""
                 Settings1.Default.Ch3BUSensorTriggered = True
                 Settings1.Default.Save()
-                ckBackupSensor2.Checked = False
-                labCh2SensorBU.Text = ""
+                ckBackupSensor3.Checked = False
+                labCh3SensorBU.Text = ""
                 ' Channel 3 is read again at once with the backup probe.
                 poleSensor3()
 
