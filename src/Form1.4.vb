@@ -370,14 +370,13 @@ Partial Public Class Form1
             ' negative value scans nothing.
             For I = 1 To CType(Settings1.Default.USBPorts.ToString, Integer)
 
-                found = False
-
                 Try
                     ' A failure on one adapter is swallowed so the remaining adapters are still
                     ' scanned. An absent adapter therefore adds no entries and reports nothing.
                     adapter = com.dalsemi.onewire.OneWireAccessProvider.getAdapter("{DS9490}", "USB" & I.ToString & "")
                     Dim e As java.util.Enumeration = adapter.getAllDeviceContainers()
                     While (e.hasMoreElements())
+                        found = False
                         Dim oc = CType(e.nextElement(), com.dalsemi.onewire.container.OneWireContainer)
                         ' Only clock devices are listed. Other 1-Wire devices on the bus are
                         ' ignored.
