@@ -30,10 +30,16 @@ set -u
 LAST=/tmp/relay-box.last        # remembers the LOGFILE of the last start
 
 serve() {   # far end of one port: stdin/stdout are the pty master (via socat)
-    local line
-    while IFS= read -r line; do
-        printf '%s %s\n' "$RELAY_PORT" "${line%$'\r'}" >> "$RELAY_LOG"
-        printf '%s\n' "$line"
+    # Each character goes straight back, as a loop-back would; each whole line is logged.
+    local c line=
+    while IFS= read -r -N 1 c; do
+        printf '%s' "$c"
+        if [ "$c" = $'\n' ]; then
+            printf '%s %s\n' "$RELAY_PORT" "${line%$'\r'}" >> "$RELAY_LOG"
+            line=
+        else
+            line+=$c
+        fi
     done
 }
 

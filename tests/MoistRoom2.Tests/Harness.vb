@@ -28,7 +28,11 @@ Friend Module Harness
 
     ''' <summary>Saved settings back to their defaults, ready for a test to set what it needs.</summary>
     Public Function Fresh() As Settings1
-        Settings1.Default.Reset()
+        ' Every setting back to the default its declaration gives.
+        For Each p As PropertyInfo In GetType(Settings1).GetProperties()
+            Dim d = p.GetCustomAttribute(Of Configuration.DefaultSettingValueAttribute)()
+            If d IsNot Nothing Then Settings1.Default(p.Name) = ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(d.Value)
+        Next
         Settings1.Default.File = Path.Combine(Work, "readings.csv")
         IO.File.Delete(Settings1.Default.File)
         Handlers.Clear()
@@ -124,6 +128,25 @@ Friend Module Harness
         Dim folder As String = Path.Combine(StandIns, "mail", "new")
         If Not Directory.Exists(folder) Then Return New List(Of String)
         Return Directory.GetFiles(folder).OrderBy(Function(n) IO.File.GetLastWriteTimeUtc(n)).Select(Function(n) IO.File.ReadAllText(n)).ToList()
+    End Function
+
+    Public Const Port0 As String = "/dev/ttyUSB0"
+    Public Const Port1 As String = "/dev/ttyUSB1"
+
+    ''' <summary>Lines the relay box stand-in has received so far, e.g. "ttyUSB0 N1".</summary>
+    Public Function Relay() As List(Of String)
+        Dim file As String = Path.Combine(StandIns, "relay.log")
+        If Not IO.File.Exists(file) Then Return New List(Of String)
+        Using r As New StreamReader(New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            Return r.ReadToEnd().Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).ToList()
+        End Using
+    End Function
+
+    ''' <summary>The relay lines after the first <paramref name="before"/>, once the box has logged them.</summary>
+    Public Function RelaySince(ByVal before As Integer, Optional ByVal atLeast As Integer = 0) As List(Of String)
+        WaitFor(Function() Relay().Count >= before + atLeast, 3)
+        Pump(10)
+        Return Relay().Skip(before).ToList()
     End Function
 
     Public Function Log(ByVal f As Form1) As String
