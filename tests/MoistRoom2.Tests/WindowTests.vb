@@ -108,7 +108,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ReadingsGoToANewFileOneRowEach()
+    Public Sub ReadingsGoToANewOrAnExistingFileOneRowEach()
         Devices("USB1 " & A & " 20.0 62.0", "USB2 " & B & " 21.0 55.0")
         With Fresh()
             .Channel1Active = True : .Sensor1 = EntryA : .Channel2Active = True : .Sensor2 = EntryB : .Save()
@@ -126,6 +126,16 @@ Public Class WindowTests
         Dim rows = File.ReadAllLines(target)
         Assert.Equal(2, rows.Length)
         Assert.Matches("^\d{1,2}/\d\d/\d{4}, \d{1,2}:\d\d:\d\d [AP]M, 68, 60, 69.8, 53$", rows(0))
+
+        Dim existing As String = Path.Combine(Work, "existing.csv")
+        File.WriteAllText(existing, "old row" & vbCrLf)
+        f.OpenFileDialog1.FileName = existing
+        Answer(Of Form)(Sub(d) d.Close())
+        Click(f.butFileAppend)
+        Assert.Equal(existing, Settings1.Default.File)
+        Click(f.Button3)
+        Assert.Equal("old row", File.ReadAllLines(existing)(0))
+        Assert.Equal(2, File.ReadAllLines(existing).Length)
         Done(f)
     End Sub
 
