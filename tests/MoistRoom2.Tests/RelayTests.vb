@@ -46,13 +46,18 @@ Public Class RelayTests
     End Sub
 
     <Fact>
-    Public Sub CycleModeRestatesBothRelaysCoolFirst()
+    Public Sub CycleModeRestatesBothRelaysCoolFirstAndStopEndsRecording()
         Channel1("22.8").ModeSelect1 = "Cycle"  ' 73 F, inside 72..74
         Dim before = Relay().Count
         Dim f = Open()
         Click(f.Button3)
         Assert.Equal({"ttyUSB0 F2", "ttyUSB0 N1"}, RelaySince(before, 2))
         Assert.Equal("Cycle Mode: heating", f.lMode1.Text)
+        Assert.True(f.Timer1.Enabled)
+        Click(f.Button4)
+        Assert.False(f.Timer1.Enabled)
+        Assert.False(Settings1.Default.IsRecording)
+        Assert.True(f.Button3.Visible)
         Done(f)
     End Sub
 
