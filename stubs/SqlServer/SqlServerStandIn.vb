@@ -169,7 +169,6 @@ Class Session
                 Dim type As Byte
                 Dim msg As Byte() = ReadMessage(type)
                 If msg Is Nothing Then Exit Do
-                If Environment.GetEnvironmentVariable("TDSDEBUG") IsNot Nothing Then Log($"#{Id} type {type:X2}: {BitConverter.ToString(msg)}")
                 Select Case type
                     Case &H12 : Send(AddressOf PreloginResponse)
                     Case &H10 : If Not Login(msg) Then Exit Do
