@@ -26,7 +26,8 @@ Public Class frmMode
         Me.tboxHelp.Size = New System.Drawing.Size(460, 300)
         Me.tboxHelp.Text = "Each reading compares the channel's temperature with its band: Lower to Upper, " & _
             "with the outer limits Lower - lower offset and Upper + upper offset." & vbCrLf & vbCrLf & _
-            "AUTO: relays are switched only when something changes. In heat mode the heater turns on " & _
+            "AUTO: heat mode sends the heater ON again on every reading below Lower, cool mode the " & _
+            "cooler ON on every reading above Upper. In heat mode the heater turns on " & _
             "below Lower and off above Upper; above Upper + offset the channel goes to cool mode and the " & _
             "cooler turns on. In cool mode the cooler stays on above Upper and turns off below Lower; below " & _
             "Lower - offset the channel goes back to heat mode and the heater turns on. Inside the band " & _
