@@ -1,9 +1,10 @@
 ' STAND-IN for SQL Server, a server that can't be had here. It speaks just enough TDS (written from
-' the MS-TDS protocol documentation) for SqlClient's PRELOGIN, LOGIN7 and a parameterised insert sent
-' as RPC sp_executesql (plus plain SQL batches), and hands both the login and each statement on to
+' the MS-TDS protocol documentation, TDS 7.2 and later) for SqlClient's PRELOGIN, LOGIN7 and a
+' parameterised insert sent as RPC sp_executesql, and hands both the login and the statement on to
 ' PostgreSQL through Npgsql: LOGIN7's user, password and database open an NpgsqlConnection, and the
-' statement runs there with its @name parameters bound as Npgsql parameters of the same names.
-' No TLS (PRELOGIN answers ENCRYPT_NOT_SUP), no result sets, no transactions, no MARS.
+' statement runs there with its @name parameters bound as Npgsql parameters of the same names. The
+' parameters are of the types the program sends: int (INTN), decimal (DECIMALN/NUMERICN) and string
+' (NVARCHAR). No TLS (PRELOGIN answers ENCRYPT_NOT_SUP), no result sets, no transactions, no MARS.
 ' Usage: mono SqlServerStandIn.exe [port] [pgHost] [pgPort]   (defaults 1433 127.0.0.1 5432)
 Imports System.IO
 Imports System.Net
@@ -57,9 +58,6 @@ Class Reader
     Function I32() As Integer
         Pos += 4 : Return BitConverter.ToInt32(B, Pos - 4)
     End Function
-    Function I64() As Long
-        Pos += 8 : Return BitConverter.ToInt64(B, Pos - 8)
-    End Function
     Function Bytes(n As Integer) As Byte()
         Dim r(n - 1) As Byte
         Buffer.BlockCopy(B, Pos, r, 0, n) : Pos += n : Return r
@@ -72,32 +70,16 @@ Class Reader
     Function Value() As Object
         Dim t As Byte = U8()
         Select Case t
-            Case &H30 : Return CShort(U8())         ' INT1
-            Case &H34 : Return BitConverter.ToInt16(Bytes(2), 0) ' INT2
-            Case &H38 : Return I32()                ' INT4
-            Case &H7F : Return I64()                ' INT8
-            Case &H32 : Return U8() <> 0          ' BIT
-            Case &H3B : Return BitConverter.ToSingle(Bytes(4), 0) ' FLT4
-            Case &H3E : Return BitConverter.ToDouble(Bytes(8), 0) ' FLT8
-            Case &H26, &H68, &H6D, &H6F, &H24                            ' INTN, BITN, FLTN, DATETIMN, GUID
+            Case &H26                                                    ' INTN
                 U8()
                 Dim n As Integer = U8()
                 If n = 0 Then Return Nothing
                 Dim d As Byte() = Bytes(n)
-                Select Case t
-                    Case &H68 : Return d(0) <> 0
-                    Case &H6D : Return If(n = 4, CDbl(BitConverter.ToSingle(d, 0)), BitConverter.ToDouble(d, 0))
-                    Case &H24 : Return New Guid(d)
-                    Case &H6F
-                        If n = 4 Then Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(d, 0)).AddMinutes(BitConverter.ToUInt16(d, 2))
-                        Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(d, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(d, 4) * 10 / 3.0))
-                    Case Else
-                        Select Case n
-                            Case 1 : Return CShort(d(0))
-                            Case 2 : Return BitConverter.ToInt16(d, 0)
-                            Case 4 : Return BitConverter.ToInt32(d, 0)
-                            Case Else : Return BitConverter.ToInt64(d, 0)
-                        End Select
+                Select Case n
+                    Case 1 : Return CShort(d(0))
+                    Case 2 : Return BitConverter.ToInt16(d, 0)
+                    Case 4 : Return BitConverter.ToInt32(d, 0)
+                    Case Else : Return BitConverter.ToInt64(d, 0)
                 End Select
             Case &H6A, &H6C                                              ' DECIMALN, NUMERICN
                 U8() : U8()
@@ -109,42 +91,13 @@ Class Reader
                 Buffer.BlockCopy(Bytes(n - 1), 0, m, 0, n - 1)
                 If BitConverter.ToInt32(m, 12) <> 0 OrElse scale > 28 Then Throw New NotSupportedException("decimal value too large for the stand-in")
                 Return New Decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), Not positive, scale)
-            Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD                      ' N/VARCHAR, N/CHAR, VARBINARY, BINARY
-                Dim maxLen As Integer = U16()
-                If t <> &HA5 AndAlso t <> &HAD Then Bytes(5)             ' collation
-                Dim data As Byte()
-                If maxLen = &HFFFF Then                                  ' PLP (the "max" form)
-                    Dim total As Long = I64()
-                    If total = -1 Then data = Nothing Else data = Chunks()
-                Else
-                    Dim n As Integer = U16()
-                    data = If(n = &HFFFF, Nothing, Bytes(n))
-                End If
-                Return Text(t, data)
-            Case &H63, &H23, &H22                                        ' NTEXT, TEXT, IMAGE
-                I32()
-                If t <> &H22 Then Bytes(5)
-                Dim n As Integer = I32()
-                Return Text(t, If(n = -1, Nothing, Bytes(n)))
+            Case &HE7                                                    ' NVARCHAR
+                U16() : Bytes(5)                                         ' max length, collation
+                Dim n As Integer = U16()
+                Return If(n = &HFFFF, Nothing, Encoding.Unicode.GetString(Bytes(n)))
             Case Else
                 Throw New NotSupportedException($"TDS type 0x{t:X2} not supported by the stand-in")
         End Select
-    End Function
-
-    Private Function Chunks() As Byte()
-        Using ms As New MemoryStream()
-            Do
-                Dim n As Integer = I32()
-                If n = 0 Then Return ms.ToArray()
-                ms.Write(Bytes(n), 0, n)
-            Loop
-        End Using
-    End Function
-
-    Private Shared Function Text(t As Byte, data As Byte()) As Object
-        If data Is Nothing OrElse t = &HA5 OrElse t = &HAD OrElse t = &H22 Then Return data
-        If t = &HE7 OrElse t = &HEF OrElse t = &H63 Then Return Encoding.Unicode.GetString(data)
-        Return Encoding.GetEncoding(1252).GetString(data)
     End Function
 End Class
 
@@ -155,7 +108,6 @@ Class Session
     Private Net As NetworkStream
     Private Pg As NpgsqlConnection
     Private PacketSize As Integer = 4096
-    Private Wide As Boolean = True     ' TDS 7.2 and later: ALL_HEADERS, 8-byte DONE counts, 4-byte line numbers
 
     Sub New(client As TcpClient, id As Integer)
         Me.Client = client : Me.Id = id
@@ -173,10 +125,6 @@ Class Session
                     Case &H12 : Send(AddressOf PreloginResponse)
                     Case &H10 : If Not Login(msg) Then Exit Do
                     Case &H3 : Rpc(msg)
-                    Case &H1 : Batch(msg)
-                    Case &H6                                                               ' ATTENTION: acknowledge
-                        Log($"#{Id} attention (cancel) acknowledged")
-                        Send(Sub(w) Done(w, &HFD, &H20, 0))
                     Case Else
                         Log($"#{Id} unknown packet type 0x{type:X2} ({msg.Length} bytes)")
                         Fail(&HFD, 16, $"TDS packet type 0x{type:X2} not supported by the stand-in")
@@ -254,8 +202,7 @@ Class Session
     End Sub
 
     Private Sub Done(w As BinaryWriter, tok As Byte, status As Integer, count As Long)
-        w.Write(tok) : w.Write(CUShort(status)) : w.Write(CUShort(0))
-        If Wide Then w.Write(count) Else w.Write(CInt(count))
+        w.Write(tok) : w.Write(CUShort(status)) : w.Write(CUShort(0)) : w.Write(count)
     End Sub
 
     Private Sub ErrorToken(w As BinaryWriter, number As Integer, severity As Byte, msg As String)
@@ -264,7 +211,7 @@ Class Session
                            b.Write(number) : b.Write(CByte(1)) : b.Write(severity)
                            b.Write(CUShort(msg.Length)) : b.Write(Encoding.Unicode.GetBytes(msg))
                            BVarChar(b, "SqlServerStandIn") : BVarChar(b, "")
-                           If Wide Then b.Write(1) Else b.Write(CShort(1))
+                           b.Write(1)
                        End Sub)
     End Sub
 
@@ -297,9 +244,6 @@ Class Session
 
     Private Function Login(m As Byte()) As Boolean
         Dim version As UInteger = BitConverter.ToUInt32(m, 4)
-        Dim major As Integer = CInt(version >> 24)
-        If major < &H70 Then major = CInt(version And &HFF)           ' some old clients send it byte-swapped
-        Wide = major >= &H72
         Dim asked As Integer = BitConverter.ToInt32(m, 8)
         If asked >= 512 Then PacketSize = Math.Min(asked, 32767)
         Dim user As String = Field(m, 40), db As String = Field(m, 68)
@@ -347,7 +291,7 @@ Class Session
 
     Private Sub Rpc(m As Byte())
         Try
-            Dim r As New Reader(m, If(Wide, BitConverter.ToInt32(m, 0), 0))      ' skip ALL_HEADERS
+            Dim r As New Reader(m, BitConverter.ToInt32(m, 0))                     ' skip ALL_HEADERS
             Dim nameLen As Integer = r.U16()
             Dim proc As String = If(nameLen = &HFFFF, "#" & r.U16(), r.Chars(nameLen))
             r.U16()                                                                ' option flags
@@ -371,17 +315,6 @@ Class Session
             End Using
         Catch ex As Exception When Not TypeOf ex Is IOException    ' a dropped client is not answered
             Fail(&HFE, 16, ex.Message)
-        End Try
-    End Sub
-
-    Private Sub Batch(m As Byte())
-        Try
-            Dim start As Integer = If(Wide, BitConverter.ToInt32(m, 0), 0)
-            Using cmd As New NpgsqlCommand(Encoding.Unicode.GetString(m, start, m.Length - start), Pg)
-                Execute(cmd, &HFD, "batch")
-            End Using
-        Catch ex As Exception When Not TypeOf ex Is IOException
-            Fail(&HFD, 16, ex.Message)
         End Try
     End Sub
 
