@@ -306,23 +306,18 @@ Class Session
             If proc <> "#10" AndAlso Not proc.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
                 Throw New NotSupportedException($"RPC {proc} not supported by the stand-in (only sp_executesql)")
             End If
-            Dim sql As String = CStr(values(0))
-            Using cmd As New NpgsqlCommand(sql, Pg)
+            If Pg Is Nothing Then Throw New InvalidOperationException("not logged in")
+            Using cmd As New NpgsqlCommand(CStr(values(0)), Pg)
                 For i As Integer = 2 To names.Count - 1                            ' 0 = @stmt, 1 = @params
                     cmd.Parameters.AddWithValue(names(i).TrimStart("@"c), If(values(i), DBNull.Value))  ' NULLs untyped, as SQL Server converts them
                 Next
-                Execute(cmd, &HFE, $"rpc sp_executesql ({names.Count - 2} params)")
+                ' Runs the statement on PostgreSQL and answers DONEPROC with the row count.
+                Dim n As Integer = cmd.ExecuteNonQuery()
+                Log($"#{Id} rpc sp_executesql ({names.Count - 2} params): {cmd.CommandText} -> {n} row(s)")
+                Send(Sub(w) Done(w, &HFE, If(n >= 0, &H10, 0), Math.Max(n, 0)))
             End Using
         Catch ex As Exception When Not TypeOf ex Is IOException    ' a dropped client is not answered
             Fail(&HFE, 16, ex.Message)
         End Try
-    End Sub
-
-    ' Runs the statement on PostgreSQL and answers DONE/DONEPROC with the row count.
-    Private Sub Execute(cmd As NpgsqlCommand, doneToken As Byte, what As String)
-        If Pg Is Nothing Then Throw New InvalidOperationException("not logged in")
-        Dim n As Integer = cmd.ExecuteNonQuery()
-        Log($"#{Id} {what}: {cmd.CommandText} -> {n} row(s)")
-        Send(Sub(w) Done(w, doneToken, If(n >= 0, &H10, 0), Math.Max(n, 0)))
     End Sub
 End Class
