@@ -192,17 +192,12 @@ Namespace com.dalsemi.onewire.container
         End Function
 
         Private Shared Sub Store(ByVal state() As SByte, ByVal offset As Integer, ByVal value As Double)
-            Dim raw() As Byte = BitConverter.GetBytes(CInt(Math.Round(value * 100)))
-            For i = 0 To 3
-                state(offset + i) = CSByte(If(raw(i) > 127, CInt(raw(i)) - 256, CInt(raw(i))))
-            Next
+            Buffer.BlockCopy(BitConverter.GetBytes(CInt(Math.Round(value * 100))), 0, state, offset, 4)
         End Sub
 
         Private Shared Function Load(ByVal state() As SByte, ByVal offset As Integer) As Double
             Dim raw(3) As Byte
-            For i = 0 To 3
-                raw(i) = CByte(CInt(state(offset + i)) And &HFF)
-            Next
+            Buffer.BlockCopy(state, offset, raw, 0, 4)
             Return BitConverter.ToInt32(raw, 0) / 100.0
         End Function
     End Class
