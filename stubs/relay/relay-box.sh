@@ -17,17 +17,11 @@
 #     gcc -shared -fPIC -o ptyshim.so ptyshim.c -ldl
 # and run the program with LD_PRELOAD=<this dir>/ptyshim.so.
 #
-# Usage:
-#   relay-box.sh COUNT LOGFILE   start in the background; returns once every
-#                                /dev/ttyUSB<i> exists.  "PID link" lines go to
-#                                LOGFILE.pids, socat errors to LOGFILE.err
-#   relay-box.sh stop [LOGFILE]  stop it, remove the links (without LOGFILE: the
-#                                last one started).  By hand: kill -- -PID for
-#                                each PID in LOGFILE.pids (process groups).
+# Usage: relay-box.sh COUNT LOGFILE   starts in the background and returns once every
+#        /dev/ttyUSB<i> exists; socat errors go to LOGFILE.err.  Stop it with
+#        pkill socat, then remove the /dev/ttyUSB<i> links.
 # Needs: socat, bash; root (to create the links in /dev).
 set -u
-
-LAST=/tmp/relay-box.last        # remembers the LOGFILE of the last start
 
 serve() {   # far end of one port: stdin/stdout are the pty master (via socat)
     # Each character goes straight back, as a loop-back would; each whole line is logged.
@@ -43,50 +37,23 @@ serve() {   # far end of one port: stdin/stdout are the pty master (via socat)
     done
 }
 
-stop() {
-    local log=${1:-}
-    if [ -z "$log" ]; then
-        [ -f "$LAST" ] || { echo "relay-box: nothing started" >&2; return 1; }
-        log=$(cat "$LAST")
-    fi
-    [ -f "$log.pids" ] || { echo "relay-box: no $log.pids" >&2; return 1; }
-    local pid dev
-    # Each socat is a session/group leader (setsid): end it with its child.
-    while read -r pid dev; do
-        [ -n "$pid" ] && kill -- "-$pid" 2>/dev/null
-    done < "$log.pids"
-    sleep 0.1
-    while read -r pid dev; do      # remove a link socat left behind
-        [ -L "$dev" ] && case $(readlink "$dev") in /dev/pts/*) rm -f "$dev" ;; esac
-    done < "$log.pids"
-    rm -f "$log.pids"
-    [ -s "$log.err" ] || rm -f "$log.err"
-    [ "$(cat "$LAST" 2>/dev/null)" = "$log" ] && rm -f "$LAST"
-    return 0
-}
-
-case "${1:-}" in
-    __serve) serve; exit ;;
-    stop)    stop "${2:-}"; exit ;;
-esac
+[ "${1:-}" = __serve ] && { serve; exit; }
 
 if [ $# -ne 2 ] || ! [ "$1" -ge 1 ] 2>/dev/null; then
-    echo "usage: $0 COUNT LOGFILE | $0 stop [LOGFILE]" >&2
+    echo "usage: $0 COUNT LOGFILE" >&2
     exit 2
 fi
 count=$1
 log=$(readlink -f "$2")
 self=$(readlink -f "$0")
 command -v socat >/dev/null || { echo "relay-box: socat is not installed" >&2; exit 1; }
-[ -f "$log.pids" ] && stop "$log"
 : >> "$log"
-: > "$log.pids"
 
 for ((i = 0; i < count; i++)); do
     dev=/dev/ttyUSB$i
     if [ -e "$dev" ] && ! [ -L "$dev" ]; then
         echo "relay-box: $dev exists and is not a link; not touching it" >&2
-        stop "$log"; exit 1
+        exit 1
     fi
     rm -f "$dev"
     # The pty must outlive every Close by the program: socat keeps its own
@@ -96,9 +63,7 @@ for ((i = 0; i < count; i++)); do
         setsid socat PTY,link="$dev",raw,echo=0,ignoreeof \
         'SYSTEM:exec "$RELAY_SELF" __serve' \
         </dev/null >/dev/null 2>>"$log.err" &
-    echo "$! $dev" >> "$log.pids"
 done
-echo "$log" > "$LAST"
 
 for ((t = 0; t < 100; t++)); do         # up to 5 s for every link
     ok=1
@@ -107,5 +72,4 @@ for ((t = 0; t < 100; t++)); do         # up to 5 s for every link
     sleep 0.05
 done
 echo "relay-box: links did not appear (see $log.err)" >&2
-stop "$log"
 exit 1
