@@ -42,8 +42,9 @@ Partial Public Class Form1
 
             ' Create an instance of the mail client, and point it at the configured smtp gateway.
             Dim mailClient As New System.Net.Mail.SmtpClient(server, 25)
-            ' The sender address doubles as the login user name. The port is fixed at 25 and SSL
-            ' is not enabled on the client.
+            ' The sender address doubles as the login user name. The port is fixed at 25, and the
+            ' connection is encrypted (STARTTLS) before the login is sent.
+            mailClient.EnableSsl = True
             Dim SendTextPass As New Net.NetworkCredential(senderAddress, senderPassword)
             mailClient.Credentials = SendTextPass
 

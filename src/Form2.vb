@@ -336,9 +336,10 @@ Public Class Form2
 
             Mail.Subject = "MOIST ROOM TEST"
             Mail.Body = "Test message from Moist Room Controller [Notification]. Notification Email is working properly."
-            ' Port 25 is fixed and SSL is not enabled, so the server must accept authenticated
-            ' plain SMTP on that port.
+            ' Port 25 is fixed, and the connection is encrypted (STARTTLS) before the login is
+            ' sent, so the server must offer STARTTLS on that port.
             Dim SmtpMail As Net.Mail.SmtpClient = New Net.Mail.SmtpClient(theMailServer, 25)
+            SmtpMail.EnableSsl = True
             Dim Credential As Net.NetworkCredential = New Net.NetworkCredential(username, passwdtemp)
             SmtpMail.Credentials = Credential
             SmtpMail.Send(Mail)

@@ -3,7 +3,9 @@
 #  - the relay box stand-in (stubs/relay): pseudo-terminals /dev/ttyUSB0-1, log in $STANDINS/relay.log
 #  - PostgreSQL with role and database moistroom (password moistroom) and src/schema.sql applied
 #  - the SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:1433, handing on to PostgreSQL
-#  - an SMTP server (python3-aiosmtpd) on 127.0.0.1:25, mail kept in $STANDINS/mail (a Maildir)
+#  - an SMTP server (python3-aiosmtpd, stubs/smtp) on 127.0.0.1:25 with STARTTLS and the login
+#    controller@example.com / moistroom, mail kept in $STANDINS/mail (a Maildir); its certificate,
+#    for localhost, is made once and added to Mono's trusted roots
 # Already running pieces are left as they are. Needs root (ports below 1024, /dev links).
 set -euo pipefail
 cd "$(dirname "$0")/.."
@@ -25,7 +27,13 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
     nohup mono stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe 1433 > "$STANDINS/sqlserver.log" 2>&1 &
 fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
-    nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$STANDINS/mail" > "$STANDINS/smtp.log" 2>&1 &
+    if [ ! -e "$STANDINS/smtp-cert.pem" ]; then
+        openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=localhost -addext subjectAltName=DNS:localhost \
+            -keyout "$STANDINS/smtp-key.pem" -out "$STANDINS/smtp-cert.pem" 2>/dev/null
+        cert-sync --quiet "$STANDINS/smtp-cert.pem"
+    fi
+    nohup /usr/bin/python3 stubs/smtp/smtp-server.py 127.0.0.1 25 "$STANDINS/mail" "$STANDINS/smtp-cert.pem" \
+        "$STANDINS/smtp-key.pem" controller@example.com moistroom > "$STANDINS/smtp.log" 2>&1 &
 fi
 for port in 1433 25; do
     for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null && break; sleep 0.2; done

@@ -3,7 +3,9 @@ Public Class EmailTests
 
     Private Function Mailing() As Settings1
         Dim s = Fresh()
-        s.EmailServer = "127.0.0.1" : s.EmailAddress = "controller@example.com" : s.EmailDestinationAddress = "ops@example.com"
+        ' The SMTP server takes mail only after STARTTLS, and this login only over it.
+        s.EmailServer = "localhost" : s.EmailAddress = "controller@example.com" : s.EmailPassword = "moistroom"
+        s.EmailDestinationAddress = "ops@example.com"
         s.Channel1Active = True : s.Sensor1 = EntryA : s.RecordingInterval = 0
         s.Save()
         Return s
