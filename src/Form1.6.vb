@@ -114,7 +114,7 @@ Partial Public Class Form1
                                 Mode1 = "cool"
                             End If
                             '------ if lower then stop cool and trigger heat
-                        ElseIf CurrentTemp1 < LowerTemp1 Then
+                        ElseIf CurrentTemp1 < LowerTemp1 And Not (Mode1 = "cool" And CurrentTemp1 < Lower_temp_range1) Then
                             If Mode1 = "heat" Then
                                 HeatOn1 = True
                                 TurnHeatOn()
@@ -237,7 +237,7 @@ Partial Public Class Form1
                             ElseIf CoolOn2 = True Then
                                 Mode2 = "cool"
                             End If
-                        ElseIf CurrentTemp2 < LowerTemp2 Then
+                        ElseIf CurrentTemp2 < LowerTemp2 And Not (Mode2 = "cool" And CurrentTemp2 < Lower_temp_range2) Then
                             If Mode2 = "heat" Then
                                 HeatOn2 = True
                                 TurnHeatOn2()
@@ -339,7 +339,7 @@ Partial Public Class Form1
                             ElseIf CoolOn3 = True Then
                                 Mode3 = "cool"
                             End If
-                        ElseIf CurrentTemp3 < LowerTemp3 Then
+                        ElseIf CurrentTemp3 < LowerTemp3 And Not (Mode3 = "cool" And CurrentTemp3 < Lower_temp_range3) Then
                             If Mode3 = "heat" Then
                                 HeatOn3 = True
                                 TurnHeatOn3()
@@ -446,7 +446,7 @@ Partial Public Class Form1
                         ElseIf CoolOn4 = True Then
                             Mode4 = "cool"
                         End If
-                    ElseIf CurrentTemp4 < LowerTemp4 Then
+                    ElseIf CurrentTemp4 < LowerTemp4 And Not (Mode4 = "cool" And CurrentTemp4 < Lower_temp_range4) Then
                         If Mode4 = "heat" Then
                             HeatOn4 = True
                             TurnHeatOn4()

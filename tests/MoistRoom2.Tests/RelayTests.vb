@@ -35,6 +35,11 @@ Public Class RelayTests
         Assert.Equal({"ttyUSB0 N2"}, RelaySince(before, 1))
         Assert.True(f.pbCoolon1.Visible)
         Assert.Equal("cool mode", f.lMode1.Text)
+        Devices("USB1 " & A & " 20.0 62.0")  ' 68 F, below the outer lower limit 72 - 2
+        before = Relay().Count
+        Click(f.Button3)
+        Assert.Equal({"ttyUSB0 N1"}, RelaySince(before, 1))
+        Assert.Equal("heat mode", f.lMode1.Text)
         Done(f)
         Channel1("21.0")  ' 69.8 F, below tLower1 72
         before = Relay().Count
