@@ -202,8 +202,8 @@ Partial Public Class Form1
                     ' In linked mode the band is rebuilt from the master reading on every pass,
                     ' overwriting what the user typed. Example: tolerance 2 and master 22.4 give
                     ' upper 23.4 and lower 21.4, each offset 1, so the outer limits are 24.4 and
-                    ' 20.4.
-                    If Settings1.Default.ComboRoomEnabled = True Then 'restrict temp range when linked with master room1
+                    ' 20.4. Without a master reading the band is left as it stands.
+                    If Settings1.Default.ComboRoomEnabled = True And Settings1.Default.Channel1Active And IsNumeric(lblCurrentTemp1.Text) Then 'restrict temp range when linked with master room1
                         tUpperoff2.Text = CStr(Settings1.Default.ComboRoomTolerance / 2)
                         tUpper2.Text = CStr(CurrentTemp1 + (Settings1.Default.ComboRoomTolerance / 2))
                         tLower2.Text = CStr(CurrentTemp1 - (Settings1.Default.ComboRoomTolerance / 2))
@@ -414,11 +414,14 @@ Partial Public Class Form1
                     Dim Lower_temp_range4 As Decimal
                     CurrentTemp4 = Convert.ToDecimal(lblCurrentTemp4.Text)   'use lblCurrentText 1,3 or 4 as per above
                     ' Channel 4 always follows the master reading, whether or not ComboRoomEnabled
-                    ' is set. It uses the same half-tolerance band as a linked channel 2.
-                    tUpperoff4.Text = CStr(Settings1.Default.ComboRoomTolerance / 2)
-                    tUpper4.Text = CStr(CurrentTemp1 + (Settings1.Default.ComboRoomTolerance / 2))
-                    tLower4.Text = CStr(CurrentTemp1 - (Settings1.Default.ComboRoomTolerance / 2))
-                    tLoweroff4.Text = CStr(Settings1.Default.ComboRoomTolerance / 2)
+                    ' is set. It uses the same half-tolerance band as a linked channel 2, and keeps
+                    ' its band while there is no master reading.
+                    If Settings1.Default.Channel1Active And IsNumeric(lblCurrentTemp1.Text) Then
+                        tUpperoff4.Text = CStr(Settings1.Default.ComboRoomTolerance / 2)
+                        tUpper4.Text = CStr(CurrentTemp1 + (Settings1.Default.ComboRoomTolerance / 2))
+                        tLower4.Text = CStr(CurrentTemp1 - (Settings1.Default.ComboRoomTolerance / 2))
+                        tLoweroff4.Text = CStr(Settings1.Default.ComboRoomTolerance / 2)
+                    End If
                     Upper_temp_range4 = Convert.ToDecimal(tUpper4.Text) + Convert.ToDecimal(tUpperoff4.Text)
                     UpperTemp4 = Convert.ToDecimal(tUpper4.Text)
                     LowerTemp4 = Convert.ToDecimal(tLower4.Text)

@@ -210,14 +210,14 @@ Partial Public Class Form1
                         CtrlTemp2 = Convert.ToDecimal(lblCurrentTemp2.Text)
 
                         ' THIS WHOLE FUNCTIONAL BLOCK FOR DETERMINING THE TCONTROL IS DIFFERENT BASED ON THE OPERATING MODE, THIS FORCES A RECALCULATION OF THE OPERATING POINTS, ESSENTIALY IGNORING WHATT THE USER HAS SET.
-                        If Settings1.Default.ComboRoomEnabled = True And Settings1.Default.FourPlugControll = False Then
+                        If Settings1.Default.ComboRoomEnabled = True And Settings1.Default.FourPlugControll = False And Ch1ON Then
                             ' Combo room: channel 2's bounds are recomputed from channel 1's
                             ' reading on every reading, overwriting what the user typed. With a
                             ' tolerance of 4 and channel 1 at 20, tUpper2 becomes 22 and tLower2
                             ' 18, both offsets become 2, so TupperMax is 24 and TlowerMin 16. This
                             ' depends on channel 1 being handled earlier in this tick. If channel
-                            ' 1 is inactive or its reading is not numeric, CtrlTemp1 keeps its
-                            ' default of 0 and the band is centred on 0.
+                            ' 1 is inactive or its reading is not numeric, the band is left as it
+                            ' stands.
                             tUpperoff2.Text = Settings1.Default.ComboRoomTolerance / 2
                             tUpper2.Text = CtrlTemp1 + (Settings1.Default.ComboRoomTolerance / 2)
                             tLower2.Text = CtrlTemp1 - (Settings1.Default.ComboRoomTolerance / 2)
@@ -444,10 +444,13 @@ Partial Public Class Form1
                         ' Channel 4 always follows channel 1 in the same way, whether or not
                         ' ComboRoomEnabled is set, using the same half-tolerance arithmetic as
                         ' channel 2. It has no cycle mode and ignores any user-entered bounds.
-                        tUpperoff4.Text = Settings1.Default.ComboRoomTolerance / 2
-                        tUpper4.Text = CtrlTemp1 + (Settings1.Default.ComboRoomTolerance / 2)
-                        tLower4.Text = CtrlTemp1 - (Settings1.Default.ComboRoomTolerance / 2)
-                        tLoweroff4.Text = Settings1.Default.ComboRoomTolerance / 2
+                        ' Without a channel 1 reading it keeps its band.
+                        If Ch1ON Then
+                            tUpperoff4.Text = Settings1.Default.ComboRoomTolerance / 2
+                            tUpper4.Text = CtrlTemp1 + (Settings1.Default.ComboRoomTolerance / 2)
+                            tLower4.Text = CtrlTemp1 - (Settings1.Default.ComboRoomTolerance / 2)
+                            tLoweroff4.Text = Settings1.Default.ComboRoomTolerance / 2
+                        End If
 
                         Dim TupperMax, Tupper, Tlower, TlowerMin As Decimal
                         TupperMax = Convert.ToDecimal(tUpper4.Text) + Convert.ToDecimal(tUpperoff4.Text)

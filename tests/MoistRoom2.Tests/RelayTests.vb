@@ -88,7 +88,22 @@ Public Class RelayTests
     End Sub
 
     <Fact>
-    Public Sub SetPointMistingSwitchesOnceAtEachSetPoint()
+    Public Sub LinkedChannelTwoKeepsItsBandWithoutAChannelOneReading()
+        Devices("USB2 " & B & " 20.0 60.0")  ' 68 F, below channel 2's band 72..74
+        With Fresh()
+            .Channel2Active = True : .Sensor2 = EntryB : .Ch2Port = Port0 : .ComboRoomEnabled = True
+            .radioMist2 = "controlled" : .tMistSPlow2 = 0 : .Save()
+        End With
+        Dim before = Relay().Count
+        Dim f = Open()
+        Click(f.Button3)
+        Assert.Equal({"ttyUSB0 N1"}, RelaySince(before, 1))
+        Assert.Equal("74", f.tUpper2.Text)
+        Done(f)
+    End Sub
+
+    <Fact>
+    Public Sub SetPointMistingSwitchesOnceAtEachSetPointAndResendsAFailedOff()
         With Channel1("22.8", "62.0")  ' 60 %RH shown
             .tMistSPlow1 = 80 : .tMistSPhigh1 = 90 : .Save()
         End With
