@@ -638,6 +638,7 @@ Partial Public Class Form1
             SerialPort1.Open()
             SerialPort1.Write("N3" & vbNewLine)
             SerialPort1.Close()
+            MistOn1 = True
             pbMiston1.Visible = True
             lMiston1.Visible = True
 
@@ -669,6 +670,7 @@ Partial Public Class Form1
             SerialPort2.Open()
             SerialPort2.Write("N3" & vbNewLine)
             SerialPort2.Close()
+            MistOn2 = True
             pbMiston2.Visible = True
             lMiston2.Visible = True
 
@@ -698,6 +700,7 @@ Partial Public Class Form1
             SerialPort3.Open()
             SerialPort3.Write("N3" & vbNewLine)
             SerialPort3.Close()
+            MistOn3 = True
             pbMiston3.Visible = True
             lMiston3.Visible = True
 
@@ -727,6 +730,7 @@ Partial Public Class Form1
             SerialPort1.Open()
             SerialPort1.Write("F3" & vbNewLine)
             SerialPort1.Close()
+            MistOn1 = False
             pbMiston1.Visible = False
             lMiston1.Visible = False
 

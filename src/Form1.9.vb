@@ -32,7 +32,9 @@ Partial Public Class Form1
             SerialPort2.Open()
             SerialPort2.Write("F3" & vbCrLf)
             SerialPort2.Close()
-            ' The indicators are hidden only after the write has succeeded.
+            ' The flag is cleared and the indicators are hidden only after the write has
+            ' succeeded, so a failed command is sent again.
+            MistOn2 = False
             pbMiston2.Visible = False
             lMiston2.Visible = False
             ' tboxMessage keeps a growing timestamped log, while tboxMessage2 shows only the
@@ -66,6 +68,7 @@ Partial Public Class Form1
             SerialPort3.Open()
             SerialPort3.Write("F3" & vbCrLf)
             SerialPort3.Close()
+            MistOn3 = False
             pbMiston3.Visible = False
             lMiston3.Visible = False
             tboxMessage.Text += "Msg 31: Ch. 3 Mist turned off " & DateTime.Now & vbCrLf
@@ -598,9 +601,9 @@ Partial Public Class Form1
                         If curHumidity < SPLow And MistOn1 = False Then
                             ' Channel 1 uses TurnMistOn and TurnMistOff without a number. Channels
                             ' 2 and 3 use the numbered versions.
-                            TurnMistOn() : MistOn1 = True
+                            TurnMistOn()
                         ElseIf curHumidity > SPHigh And MistOn1 = True Then
-                            TurnMistOff() : MistOn1 = False
+                            TurnMistOff()
                         End If
                     Else
                         ' While the setpoints are inverted, nothing is switched and the mist stays
@@ -616,9 +619,9 @@ Partial Public Class Form1
                     ' off for 10. A value of 0 behaves like 1. The "* 1" converts the box text to
                     ' a number, so a blank or non-numeric box throws and ends up in Error Code 32.
                     If MistOn1 = True And MistTick1 >= (tMistOn1.Text * 1) Then
-                        TurnMistOff() : MistTick1 = 0 : MistOn1 = False
+                        TurnMistOff() : MistTick1 = 0
                     ElseIf MistOn1 = False And MistTick1 >= (tMistOff1.Text * 1) Then
-                        TurnMistOn() : MistTick1 = 0 : MistOn1 = True
+                        TurnMistOn() : MistTick1 = 0
                     End If
                     ' The counter is raised only in cycle mode and keeps its value while another
                     ' mode is selected. Returning to cycle mode can therefore switch on the very
@@ -628,7 +631,7 @@ Partial Public Class Form1
                     ' Continuous mode sends the on command only once, while the flag says the mist
                     ' is off. It never sends off, so after a mode change the mist keeps running
                     ' until the new mode's rules switch it.
-                    If MistOn1 = False Then : TurnMistOn() : MistOn1 = True : End If
+                    If MistOn1 = False Then : TurnMistOn() : End If
                 End If
             End If
             If Settings1.Default.Channel2Active = True Then
@@ -639,11 +642,11 @@ Partial Public Class Form1
                     Dim SPHigh As Decimal = tMistSPhigh2.Text
                     If SPHigh >= SPLow Then
                         If curHumidity < SPLow And MistOn2 = False Then
-                            TurnMistOn2() : MistOn2 = True
+                            TurnMistOn2()
                         ElseIf curHumidity > SPHigh And MistOn2 = True Then
-                            ' TurnMistOff2 catches its own serial errors, so MistOn2 is cleared
-                            ' here even when the off command never reached the port.
-                            TurnMistOff2() : MistOn2 = False
+                            ' TurnMistOff2 clears MistOn2 only when the off command reached the
+                            ' port, so a failed one is sent again on the next tick.
+                            TurnMistOff2()
                         End If
                     Else
                         tboxMessage.Text += "The upper setpoint for [Humidity Mister Channel 2] is below the lower setpoint." & vbCrLf
@@ -653,13 +656,13 @@ Partial Public Class Form1
                     ' Same tick counting as channel 1: each phase lasts the entered number of
                     ' ticks, and a blank box throws into Error Code 32.
                     If MistOn2 = True And MistTick2 >= (tMistOn2.Text * 1) Then
-                        TurnMistOff2() : MistTick2 = 0 : MistOn2 = False
+                        TurnMistOff2() : MistTick2 = 0
                     ElseIf MistOn2 = False And MistTick2 >= (tMistOff2.Text * 1) Then
-                        TurnMistOn2() : MistTick2 = 0 : MistOn2 = True
+                        TurnMistOn2() : MistTick2 = 0
                     End If
                     MistTick2 += 1
                 Else    'Continuous
-                    If MistOn2 = False Then : TurnMistOn2() : MistOn2 = True : End If
+                    If MistOn2 = False Then : TurnMistOn2() : End If
                 End If
             End If
             If Settings1.Default.Channel3Active = True Then
@@ -669,9 +672,9 @@ Partial Public Class Form1
                     Dim SPHigh As Decimal = tMistSPhigh3.Text
                     If SPHigh >= SPLow Then
                         If curHumidity < SPLow And MistOn3 = False Then
-                            TurnMistOn3() : MistOn3 = True
+                            TurnMistOn3()
                         ElseIf curHumidity > SPHigh And MistOn3 = True Then
-                            TurnMistOff3() : MistOn3 = False
+                            TurnMistOff3()
                         End If
                     Else
                         tboxMessage.Text += "The upper setpoint for [Humidity Mister Channel 3] is below the lower setpoint." & vbCrLf
@@ -680,13 +683,13 @@ Partial Public Class Form1
                 ElseIf rbMistCycle3.Checked = True Then    'Repetitive Cycle
                     ' Same tick counting as channel 1 for channel 3.
                     If MistOn3 = True And MistTick3 >= (tMistOn3.Text * 1) Then
-                        TurnMistOff3() : MistTick3 = 0 : MistOn3 = False
+                        TurnMistOff3() : MistTick3 = 0
                     ElseIf MistOn3 = False And MistTick3 >= (tMistOff3.Text * 1) Then
-                        TurnMistOn3() : MistTick3 = 0 : MistOn3 = True
+                        TurnMistOn3() : MistTick3 = 0
                     End If
                     MistTick3 += 1
                 Else    'Continuous
-                    If MistOn3 = False Then : TurnMistOn3() : MistOn3 = True : End If
+                    If MistOn3 = False Then : TurnMistOn3() : End If
                 End If
             End If
 

@@ -113,6 +113,10 @@ Public Class RelayTests
         Raise(f.TimerMist, "OnTick")
         Devices("USB1 " & A & " 22.8 97.0")
         Raise(f.TimerPoll, "OnTick")
+        f.ComboPort1.SelectedItem = ""
+        Raise(f.TimerMist, "OnTick")
+        Assert.Contains("Error Code 29", Log(f))
+        f.ComboPort1.SelectedItem = Port0
         Raise(f.TimerMist, "OnTick")
         Assert.Equal({"ttyUSB0 N3", "ttyUSB0 F3"}, RelaySince(before, 2))
         Assert.False(f.pbMiston1.Visible)
