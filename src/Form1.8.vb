@@ -105,8 +105,8 @@ Partial Public Class Form1
 
         Try
             SaveFileDialog1.Filter = "Text (*.TXT)|*.TXT|Doc (*.DOC)|*.CSV|Comma delimited (*.CSV)|*.CSV|Excel (*.XLS)|*.XLS|All files (*.*)|*.*"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            ' A cancelled dialog keeps the previous file, untouched.
+            If SaveFileDialog1.ShowDialog() = DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 ' OpenMode.Output creates the file, or truncates it to empty if it exists, so
                 ' later recordings start in an empty file. File number 1 must not already be in
                 ' use by another FileOpen.
@@ -132,7 +132,7 @@ Partial Public Class Form1
     ''' readings to the remote server. Any failure is shown as Error Code 13 rather than thrown.
     ''' </summary>
     Private Sub RecordReadings()
-        If tboxMessage.Lines.Length > 220 Then tboxMessage.Text &= ""
+        If tboxMessage.Lines.Length > 220 Then tboxMessage.Text = ""
 
         'Some 1-wire devices are on a separate thread; their freshest data
         'may be available before or after the foreground thread reads

@@ -81,6 +81,14 @@ Friend Module Harness
         Raise(target, "OnClick")
     End Sub
 
+    ''' <summary>Clicks the button with this text anywhere in a window, e.g. a file dialog's "Save".</summary>
+    Public Sub Press(ByVal window As Control, ByVal text As String)
+        For Each c As Control In window.Controls
+            If TypeOf c Is Button AndAlso c.Text = text Then DirectCast(c, Button).PerformClick() : Exit Sub
+            Press(c, text)
+        Next
+    End Sub
+
     ''' <summary>Types one key into a box; returns True when the box let it through.</summary>
     Public Function KeyAccepted(ByVal box As Control, ByVal key As Char) As Boolean
         Dim e As New KeyPressEventArgs(key)

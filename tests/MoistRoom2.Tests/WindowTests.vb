@@ -117,15 +117,21 @@ Public Class WindowTests
         File.WriteAllText(target, "old row" & vbCrLf)
         Dim f = Open()
         f.SaveFileDialog1.FileName = target
-        Answer(Of Form)(Sub(d) d.Close())
+        f.SaveFileDialog1.OverwritePrompt = False
+        Answer(Of Form)(Sub(d) Press(d, "Save"))
         Click(f.butFileNew)
         Assert.Equal(target, Settings1.Default.File)
         Assert.Equal(0, File.ReadAllLines(target).Length)
         Click(f.Button3)
+        f.tboxMessage.Text = String.Join(vbCrLf, Enumerable.Repeat("old line", 230))
         Click(f.Button3)
+        Assert.DoesNotContain("old line", Log(f))
         Dim rows = File.ReadAllLines(target)
         Assert.Equal(2, rows.Length)
         Assert.Matches("^\d{1,2}/\d\d/\d{4}, \d{1,2}:\d\d:\d\d [AP]M, 68, 60, 69.8, 53$", rows(0))
+        Answer(Of Form)(Sub(d) d.Close())
+        Click(f.butFileNew)
+        Assert.Equal(2, File.ReadAllLines(target).Length)
 
         Dim existing As String = Path.Combine(Work, "existing.csv")
         File.WriteAllText(existing, "old row" & vbCrLf)
