@@ -150,7 +150,7 @@ Partial Public Class Form1
             If Settings1.Default.Channel1Active = True Then
                 ' Values are taken from the label text as displayed, not from raw readings, so the
                 ' file holds whatever formatting and units the labels show.
-                ChanSettings &= lblCurrentTemp1.Text & _
+                ChanSettings &= ", " & lblCurrentTemp1.Text & _
                                 ", " & lblCurrentHumidity1.Text
             End If
 
@@ -172,7 +172,7 @@ Partial Public Class Form1
             ' With channels 1 and 3 active, a row has six fields: date, time, temp1, humidity1,
             ' temp3, humidity3.
             objWriter.WriteLine(Format(Date.Now, "M/dd/yyyy") & ", " & _
-                                Format(Date.Now, "h:mm:ss tt") & ", " & _
+                                Format(Date.Now, "h:mm:ss tt") & _
                                 ChanSettings)
             ' The writer is closed after every row, so the file is not held open between
             ' recordings.
