@@ -225,9 +225,9 @@ Public Class Form2
 
     Private Sub DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         ' DataReceived runs on a thread-pool thread, so the text box and Label1 must only be
-        ' touched through Invoke, which runs updateTextBox on the UI thread and waits for it to
-        ' finish.
-        txtDataReceived.Invoke(New myDelegate(AddressOf updateTextBox))
+        ' touched through BeginInvoke, which queues updateTextBox for the UI thread without
+        ' waiting, so closing the port on the UI thread cannot deadlock with this handler.
+        txtDataReceived.BeginInvoke(New myDelegate(AddressOf updateTextBox))
     End Sub
 
     Delegate Sub myDelegate()
@@ -244,8 +244,8 @@ Public Class Form2
         With txtDataReceived
             ' Replies are appended, not replaced, so a code split across two reads (e.g. "N" then
             ' "1") is still found. Each button clears the box before sending, so an earlier reply
-            ' cannot match again.
-            .AppendText(SerialPort1.ReadExisting())
+            ' cannot match again. A port closed before this ran has nothing left to read.
+            If SerialPort1.IsOpen Then .AppendText(SerialPort1.ReadExisting())
         End With
         cmdString = txtDataReceived.Text
         ind4 = cmdString.IndexOf("N1")
@@ -269,6 +269,10 @@ Public Class Form2
             Label1.Text = "Message received from controller: Cooling channel OFF"
         ElseIf ind5 <> -1 Then
             Label1.Text = "Message received from controller: Misting channel OFF"
+        ElseIf cmdString.IndexOf("N4") <> -1 Then
+            Label1.Text = "Message received from controller: Heating 2 channel ON"
+        ElseIf cmdString.IndexOf("F4") <> -1 Then
+            Label1.Text = "Message received from controller: Heating 2 channel OFF"
         End If
     End Sub
 
@@ -359,7 +363,12 @@ Public Class Form2
 
     Private Sub Form2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' SaveChanges runs on every close, whether from Save and Close or the window's close box.
-        SaveChanges()
+        ' A box that holds no number stops the save; the window still closes.
+        Try
+            SaveChanges()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>

@@ -256,6 +256,16 @@ Public Class WindowTests
             Assert.Equal(2, .PollFrequency_m)
         End With
         Assert.True(f.Panel4.Visible)
+        Answer(Of Form2)(Sub(u)
+                             u.tUSBcount.Text = "4"
+                             u.tM_correct.Text = ""
+                             Click(u.Button6)
+                         End Sub)
+        f.UtilitiesToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.Equal(3, Settings1.Default.USBPorts)
+        Assert.Equal(1, MessageBoxes)
+        Assert.Empty(Application.OpenForms.OfType(Of Form2))
         Done(f)
     End Sub
 
