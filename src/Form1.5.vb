@@ -358,12 +358,13 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' The interval is saved on every change that parses as a number. Empty text fails IsNumeric,
-    ''' so the stored interval keeps its last value.
+    ''' The interval is saved on every change that parses as a whole number. Empty text, or digits
+    ''' beyond the Integer range, fail the parse, so the stored interval keeps its last value.
     ''' </summary>
     Private Sub tboxFreq_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tboxFreq.TextChanged
-        If (IsNumeric(tboxFreq.Text)) Then
-            Settings1.Default.RecordingInterval = CInt(tboxFreq.Text)
+        Dim interval As Integer
+        If Integer.TryParse(tboxFreq.Text, interval) Then
+            Settings1.Default.RecordingInterval = interval
             Settings1.Default.Save()
         End If
     End Sub

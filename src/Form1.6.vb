@@ -467,7 +467,7 @@ Partial Public Class Form1
                     End If    'no change if in the lower range and mode is heat - this is to give initiative for hight temp range
                     TestMode = Mode4
                     If TestMode = "cool" Then TestMode = "standby"
-                    lMode4.Text = Mode4 & " mode"
+                    lMode4.Text = TestMode & " mode"
                 Else DisplayError("Channel Heat 2 is activated but no valid temperature reading from Channel Heat 2 Sensor B3", 4)
                 End If
             End If

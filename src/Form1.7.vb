@@ -502,7 +502,7 @@ Partial Public Class Form1
                         If AlternateMode = "cool" Then
                             AlternateMode = "standby"
                         End If
-                        lMode4.Text = Mode4 & " mode"
+                        lMode4.Text = AlternateMode & " mode"
 
                     Else
                         DisplayError("Channel Heat 2 is activated but no valid temperature reading from Channel Heat 2 Sensor", 4)
