@@ -5,7 +5,8 @@
 #  - the SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:1433, handing on to PostgreSQL
 #  - an SMTP server (python3-aiosmtpd, stubs/smtp) on 127.0.0.1:25 with STARTTLS and the login
 #    controller@example.com / moistroom, mail kept in $STANDINS/mail (a Maildir); its certificate,
-#    for localhost, is made once and added to Mono's trusted roots
+#    for localhost, is made once and trusted the Debian way (update-ca-certificates, whose hook
+#    updates Mono's store)
 # Already running pieces are left as they are. Needs root (ports below 1024, /dev links).
 set -euo pipefail
 cd "$(dirname "$0")/.."
@@ -29,8 +30,9 @@ fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
     if [ ! -e "$STANDINS/smtp-cert.pem" ]; then
         openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=localhost -addext subjectAltName=DNS:localhost \
-            -keyout "$STANDINS/smtp-key.pem" -out "$STANDINS/smtp-cert.pem" 2>/dev/null
-        cert-sync --quiet "$STANDINS/smtp-cert.pem"
+            -addext basicConstraints=critical,CA:FALSE -keyout "$STANDINS/smtp-key.pem" -out "$STANDINS/smtp-cert.pem" 2>/dev/null
+        cp "$STANDINS/smtp-cert.pem" /usr/local/share/ca-certificates/moistroom-smtp.crt
+        update-ca-certificates >/dev/null 2>&1
     fi
     nohup /usr/bin/python3 stubs/smtp/smtp-server.py 127.0.0.1 25 "$STANDINS/mail" "$STANDINS/smtp-cert.pem" \
         "$STANDINS/smtp-key.pem" controller@example.com moistroom > "$STANDINS/smtp.log" 2>&1 &
