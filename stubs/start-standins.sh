@@ -6,7 +6,7 @@
 #  - an SMTP server (python3-aiosmtpd, stubs/smtp) on 127.0.0.1:25 with STARTTLS and the login
 #    controller@example.com / moistroom, mail kept in $STANDINS/mail (a Maildir); its certificate,
 #    for localhost, is made once and trusted the Debian way (update-ca-certificates, whose hook
-#    updates Mono's store)
+#    updates Mono's store; a new subject each time, as Mono's store files certificates by subject)
 # Already running pieces are left as they are. Needs root (ports below 1024, /dev links).
 set -euo pipefail
 cd "$(dirname "$0")/.."
@@ -29,7 +29,7 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
 fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
     if [ ! -e "$STANDINS/smtp-cert.pem" ]; then
-        openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=localhost -addext subjectAltName=DNS:localhost \
+        openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=localhost/O=MoistRoom2 SMTP $(date +%s)" -addext subjectAltName=DNS:localhost \
             -addext basicConstraints=critical,CA:FALSE -keyout "$STANDINS/smtp-key.pem" -out "$STANDINS/smtp-cert.pem" 2>/dev/null
         cp "$STANDINS/smtp-cert.pem" /usr/local/share/ca-certificates/moistroom-smtp.crt
         update-ca-certificates >/dev/null 2>&1
