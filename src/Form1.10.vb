@@ -75,7 +75,7 @@ Partial Public Class Form1
                 ' SqlClient takes the port after a comma in Data Source, as "host, port".
                 Dim sqlConnString As String = "Data Source=" & myDataSource & ", " & myPort & ";Initial Catalog=" & myDatabase & ";Persist Security Info=True;User ID=" & myUserID & ";Password=" & myPassword
                 Dim sqlInsert As String = "INSERT INTO ROOM_LOG (ROOM_ID, LOGTIME, TEMP, HUMIDITY, SOURCE, ROOM_ID2, TEMP2, HUMIDITY2, ROOM_ID3, TEMP3, HUMIDITY3) VALUES (@RoomID, @LogTime, @Temp, @Humidity, @Source, NULL, NULL, NULL, NULL, NULL, NULL)"
-                Dim sqlConn As New SqlConnection(sqlConnString)
+                Using sqlConn As New SqlConnection(sqlConnString)
                 Dim sqlCmd As New SqlCommand(sqlInsert, sqlConn)
                 sqlCmd.Parameters.AddWithValue("@RoomID", Settings1.Default.REMOTE_Room1)
                 ' LOGTIME is sent as a string from CStr, so its layout follows the current culture
@@ -87,12 +87,13 @@ Partial Public Class Form1
                 sqlConn.Open()
                 sqlCmd.ExecuteNonQuery()
                 sqlConn.Close()
+                End Using
             Else
                 Dim db2ConnString As String = "Database=" & myDatabase & ";User ID=" & myUserID & ";Password=" & myPassword & ";Server=" & myDataSource & ":" & myPort
                 ' LOG_ID is computed inside the insert as the largest existing id plus one.
                 ' COALESCE makes the first row on an empty table get 1.
                 Dim db2Insert As String = "INSERT INTO IXRIVO.MOIST_ROOM (LOG_ID, FROM_PC, LOGTIME, ROOM_ID1, TEMP1, HUMIDITY1, ROOM_ID2, TEMP2, HUMIDITY2, ROOM_ID3, TEMP3, HUMIDITY3) VALUES ((SELECT COALESCE (MAX(LOG_ID), 0) + 1 FROM IXRIVO.MOIST_ROOM), ?, ?, ?, ?, ?, NULL, NULL, NULL, NULL, NULL, NULL)"
-                Dim db2Conn As New DB2Connection(db2ConnString)
+                Using db2Conn As New DB2Connection(db2ConnString)
                 Dim db2Cmd As New DB2Command(db2Insert, db2Conn)
                 ' The DB2 statement uses positional "?" markers, so these Add calls must stay in
                 ' column order: FROM_PC, LOGTIME, ROOM_ID1, TEMP1, HUMIDITY1. The parameter names
@@ -106,6 +107,7 @@ Partial Public Class Form1
                 db2Conn.Open()
                 db2Cmd.ExecuteNonQuery()
                 db2Conn.Close()
+                End Using
             End If
 
             ' The full log box gets the message appended, while the second box shows only the
