@@ -1,4 +1,4 @@
--- Tables that RecordOnRemoteServer (Form1.10.vb) inserts into, for PostgreSQL.
+-- Tables that RecordOnRemoteServer (Form1.Events.vb) inserts into, for PostgreSQL.
 -- LOGTIME arrives as text from both the SQL Server and the DB2 insert.
 CREATE TABLE IF NOT EXISTS ROOM_LOG (
     ROOM_ID INTEGER,
