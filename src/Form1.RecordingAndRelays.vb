@@ -142,7 +142,7 @@ Partial Public Class Form1
         'may be recorded more than once at the same time. Accepting it is
         'easier than correcting the designs to prevent it.
 
-        Dim ChanSettings As String
+        Dim ChanReadings As String
 
         Try
             'If Channel 1 is active, record temp and humidity to the csv file
@@ -150,17 +150,17 @@ Partial Public Class Form1
             If Settings1.Default.Channel1Active = True Then
                 ' Values are taken from the label text as displayed, not from raw readings, so the
                 ' file holds whatever formatting and units the labels show.
-                ChanSettings &= ", " & lblCurrentTemp1.Text & _
+                ChanReadings &= ", " & lblCurrentTemp1.Text & _
                                 ", " & lblCurrentHumidity1.Text
             End If
 
             If Settings1.Default.Channel2Active = True Then
-                ChanSettings &= ", " & lblCurrentTemp2.Text & _
+                ChanReadings &= ", " & lblCurrentTemp2.Text & _
                                 ", " & lblCurrentHumidity2.Text
             End If
 
             If Settings1.Default.Channel3Active = True Then
-                ChanSettings &= ", " & lblCurrentTemp3.Text & _
+                ChanReadings &= ", " & lblCurrentTemp3.Text & _
                                 ", " & lblCurrentHumidity3.Text
             End If
 
@@ -173,7 +173,7 @@ Partial Public Class Form1
             ' temp3, humidity3.
             objWriter.WriteLine(Format(Date.Now, "M/dd/yyyy") & ", " & _
                                 Format(Date.Now, "h:mm:ss tt") & _
-                                ChanSettings)
+                                ChanReadings)
             ' The writer is closed after every row, so the file is not held open between
             ' recordings.
             objWriter.Close()

@@ -388,7 +388,7 @@ Partial Public Class Form1
             If Settings1.Default.Ch1BUSensorAssigned Then
                 ' This holds the ID being replaced and is quoted in the message so the old probe
                 ' can be found.
-                Dim newSensor As String = Settings1.Default.Sensor1
+                Dim previousSensor As String = Settings1.Default.Sensor1
                 Settings1.Default.Sensor1 = Settings1.Default.Ch1BUSensor
                 labCh1Sensor.Text = Settings1.Default.Ch1BUSensor
 
@@ -406,7 +406,7 @@ Partial Public Class Form1
                 ' values.
                 poleSensor1()
 
-                errortext = errortext & ". Channel 1 Backup Sensor was enabled and assigned to Channel 1. Check the previous Sensor (ID " & newSensor & ")."
+                errortext = errortext & ". Channel 1 Backup Sensor was enabled and assigned to Channel 1. Check the previous Sensor (ID " & previousSensor & ")."
                 isError = "MOIST ROOM SENSOR ERROR - BACKUP SENSOR ACTIVATED"
                 MessageBox.Show(errortext)
                 btnBU1.Visible = True
@@ -420,7 +420,7 @@ Partial Public Class Form1
         If channel = 2 Then
             If Settings1.Default.Ch2BUSensorAssigned Then
                 ' This holds the channel 2 ID being replaced, for the message.
-                Dim newSensor As String = Settings1.Default.Sensor2
+                Dim previousSensor As String = Settings1.Default.Sensor2
                 Settings1.Default.Sensor2 = Settings1.Default.Ch2BUSensor
                 labCh2Sensor.Text = Settings1.Default.Ch2BUSensor
 
@@ -435,7 +435,7 @@ Partial Public Class Form1
                 ' Channel 2 is read again at once with the backup probe.
                 poleSensor2()
 
-                errortext = errortext & ". Channel 2 Backup Sensor was enabled and assigned to Channel 2. Check the previous Sensor (ID " & newSensor & ")."
+                errortext = errortext & ". Channel 2 Backup Sensor was enabled and assigned to Channel 2. Check the previous Sensor (ID " & previousSensor & ")."
                 isError = "MOIST ROOM SENSOR ERROR - BACKUP SENSOR ACTIVATED"
                 MessageBox.Show(errortext)
                 btnBU2.Visible = True
@@ -449,7 +449,7 @@ Partial Public Class Form1
         If channel = 3 Then
             If Settings1.Default.Ch3BUSensorAssigned Then
                 ' This holds the channel 3 ID being replaced, for the message.
-                Dim newSensor As String = Settings1.Default.Sensor3
+                Dim previousSensor As String = Settings1.Default.Sensor3
                 Settings1.Default.Sensor3 = Settings1.Default.Ch3BUSensor
                 labCh3Sensor.Text = Settings1.Default.Ch3BUSensor
 
@@ -464,7 +464,7 @@ Partial Public Class Form1
                 ' Channel 3 is read again at once with the backup probe.
                 poleSensor3()
 
-                errortext = errortext & ". Channel 3 Backup Sensor was enabled and assigned to Channel 3. Check the previous Sensor (ID " & newSensor & ")."
+                errortext = errortext & ". Channel 3 Backup Sensor was enabled and assigned to Channel 3. Check the previous Sensor (ID " & previousSensor & ")."
                 isError = "MOIST ROOM SENSOR ERROR - BACKUP SENSOR ACTIVATED"
                 MessageBox.Show(errortext)
                 btnBU3.Visible = True

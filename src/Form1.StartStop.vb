@@ -404,7 +404,7 @@ Partial Public Class Form1
             End If
 
             '&----------find lower and upper temp in range for Channel 4 if selected
-            Dim TestMode As String
+            Dim ShownMode4 As String
             If Settings1.Default.FourPlugControll = True Then
                 If IsNumeric(lblCurrentTemp4.Text) Then
                     Dim CurrentTemp4 As Decimal
@@ -465,9 +465,9 @@ Partial Public Class Form1
                             HeatOn4 = True
                         End If
                     End If    'no change if in the lower range and mode is heat - this is to give initiative for hight temp range
-                    TestMode = Mode4
-                    If TestMode = "cool" Then TestMode = "standby"
-                    lMode4.Text = TestMode & " mode"
+                    ShownMode4 = Mode4
+                    If ShownMode4 = "cool" Then ShownMode4 = "standby"
+                    lMode4.Text = ShownMode4 & " mode"
                 Else DisplayError("Channel Heat 2 is activated but no valid temperature reading from Channel Heat 2 Sensor B3", 4)
                 End If
             End If

@@ -498,11 +498,11 @@ Partial Public Class Form1
                                 CoolOn4 = 0
                             End If
                         End If
-                        Dim AlternateMode As String = Mode4
-                        If AlternateMode = "cool" Then
-                            AlternateMode = "standby"
+                        Dim ShownMode4 As String = Mode4
+                        If ShownMode4 = "cool" Then
+                            ShownMode4 = "standby"
                         End If
-                        lMode4.Text = AlternateMode & " mode"
+                        lMode4.Text = ShownMode4 & " mode"
 
                     Else
                         DisplayError("Channel Heat 2 is activated but no valid temperature reading from Channel Heat 2 Sensor", 4)

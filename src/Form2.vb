@@ -233,12 +233,6 @@ Public Class Form2
     Delegate Sub myDelegate()
 
     Public Sub updateTextBox()
-        Dim ind1 As Integer
-        Dim ind2 As Integer
-        Dim ind3 As Integer
-        Dim ind4 As Integer
-        Dim ind5 As Integer
-        Dim ind6 As Integer
         Dim cmdString As String
 
         With txtDataReceived
@@ -248,26 +242,20 @@ Public Class Form2
             If SerialPort1.IsOpen Then .AppendText(SerialPort1.ReadExisting())
         End With
         cmdString = txtDataReceived.Text
-        ind4 = cmdString.IndexOf("N1")
-        ind2 = cmdString.IndexOf("N2")
-        ind6 = cmdString.IndexOf("N3")
-        ind3 = cmdString.IndexOf("F1")
-        ind1 = cmdString.IndexOf("F2")
-        ind5 = cmdString.IndexOf("F3")
 
         ' The whole buffer is searched, so the first code in this order wins, not the newest one.
         ' If "N1" and "F2" both arrived since the last clear, the label shows Heating ON.
-        If ind4 <> -1 Then
+        If cmdString.IndexOf("N1") <> -1 Then
             Label1.Text = "Message received from controller: Heating channel ON"
-        ElseIf ind2 <> -1 Then
+        ElseIf cmdString.IndexOf("N2") <> -1 Then
             Label1.Text = "Message received from controller: Cooling channel ON"
-        ElseIf ind6 <> -1 Then
+        ElseIf cmdString.IndexOf("N3") <> -1 Then
             Label1.Text = "Message received from controller: Misting channel ON"
-        ElseIf ind3 <> -1 Then
+        ElseIf cmdString.IndexOf("F1") <> -1 Then
             Label1.Text = "Message received from controller: Heating channel OFF"
-        ElseIf ind1 <> -1 Then
+        ElseIf cmdString.IndexOf("F2") <> -1 Then
             Label1.Text = "Message received from controller: Cooling channel OFF"
-        ElseIf ind5 <> -1 Then
+        ElseIf cmdString.IndexOf("F3") <> -1 Then
             Label1.Text = "Message received from controller: Misting channel OFF"
         ElseIf cmdString.IndexOf("N4") <> -1 Then
             Label1.Text = "Message received from controller: Heating 2 channel ON"
