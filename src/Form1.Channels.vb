@@ -368,12 +368,12 @@ Partial Public Class Form1
             ' USBPorts sets how many adapters, USB1 to USBn, are scanned. A non-numeric value
             ' throws to the outer handler as Error Code 2, and no channel checks run. Zero or a
             ' negative value scans nothing.
-            For I = 1 To CType(Settings1.Default.USBPorts.ToString, Integer)
+            For I = 1 To Settings1.Default.USBPorts
 
                 Try
                     ' A failure on one adapter is swallowed so the remaining adapters are still
                     ' scanned. An absent adapter therefore adds no entries and reports nothing.
-                    adapter = com.dalsemi.onewire.OneWireAccessProvider.getAdapter("{DS9490}", "USB" & I.ToString & "")
+                    adapter = com.dalsemi.onewire.OneWireAccessProvider.getAdapter("{DS9490}", "USB" & I.ToString)
                     Dim e As java.util.Enumeration = adapter.getAllDeviceContainers()
                     While (e.hasMoreElements())
                         found = False

@@ -234,9 +234,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpper1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpper1.KeyPress
-        ' Only characters that IsNumeric accepts on their own, plus Backspace (character code 8),
+        ' Only characters that IsNumeric accepts on their own, plus Backspace,
         ' reach the box. Every other key is swallowed here.
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tLoweroff1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tLoweroff1.TextChanged
@@ -247,7 +247,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tLoweroff1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tLoweroff1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tUpperoff1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpperoff1.TextChanged
@@ -258,7 +258,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpperoff1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpperoff1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub rbMistCycle1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMistCycle1.CheckedChanged
@@ -300,7 +300,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPlow1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPlow1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistSPhigh1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistSPhigh1.TextChanged
@@ -311,7 +311,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPhigh1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPhigh1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOn1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOn1.TextChanged
@@ -322,7 +322,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOn1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOn1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOff1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOff1.TextChanged
@@ -333,7 +333,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOff1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOff1.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     'Channel 2
@@ -348,7 +348,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tLower2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tLower2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tUpper2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpper2.TextChanged
@@ -359,7 +359,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpper2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpper2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tLoweroff2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tLoweroff2.TextChanged
@@ -370,7 +370,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tLoweroff2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tLoweroff2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tUpperoff2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpperoff2.TextChanged
@@ -381,7 +381,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpperoff2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpperoff2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub rbMistCycle2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMistCycle2.CheckedChanged
@@ -419,7 +419,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPlow2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPlow2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistSPhigh2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistSPhigh2.TextChanged
@@ -430,7 +430,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPhigh2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPhigh2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOn2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOn2.TextChanged
@@ -441,7 +441,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOn2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOn2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOff2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOff2.TextChanged
@@ -452,7 +452,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOff2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOff2.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     'Channel 3
@@ -467,7 +467,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tLower3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tLower3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tUpper3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpper3.TextChanged
@@ -478,7 +478,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpper3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpper3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tLoweroff3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tLoweroff3.TextChanged
@@ -489,7 +489,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tLoweroff3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tLoweroff3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tUpperoff3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpperoff3.TextChanged
@@ -500,7 +500,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tUpperoff3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tUpperoff3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub rbMistCycle3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMistCycle3.CheckedChanged
@@ -538,7 +538,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPlow3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPlow3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistSPhigh3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistSPhigh3.TextChanged
@@ -549,7 +549,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistSPhigh3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistSPhigh3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOn3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOn3.TextChanged
@@ -560,7 +560,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOn3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOn3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 
     Private Sub tMistOff3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tMistOff3.TextChanged
@@ -571,7 +571,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub tMistOff3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tMistOff3.KeyPress
-        e.Handled = Not (IsNumeric(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back)
     End Sub
 #End Region
 

@@ -137,7 +137,7 @@ Partial Public Class Form1
                                     TurnHeatOn()
                                 ElseIf CoolOn1 = True Then
                                     TurnCoolOff()
-                                    CoolOn1 = 0
+                                    CoolOn1 = False
                                 End If
                             End If
                             lMode1.Text = Mode1 & " mode"
@@ -266,7 +266,7 @@ Partial Public Class Form1
                                     TurnHeatOn2()
                                 ElseIf CoolOn2 = True Then
                                     TurnCoolOff2()
-                                    CoolOn2 = 0
+                                    CoolOn2 = False
                                 End If
                             End If
                             lMode2.Text = Mode2 & " mode"
@@ -369,7 +369,7 @@ Partial Public Class Form1
                                     TurnHeatOn3()
                                 ElseIf CoolOn3 = True Then
                                     TurnCoolOff3()
-                                    CoolOn3 = 0
+                                    CoolOn3 = False
                                 End If
                             End If
                             lMode3.Text = Mode3 & " mode"
@@ -495,7 +495,7 @@ Partial Public Class Form1
                                 TurnHeatOn4()
                             ElseIf CoolOn4 = True Then
 
-                                CoolOn4 = 0
+                                CoolOn4 = False
                             End If
                         End If
                         Dim ShownMode4 As String = Mode4
