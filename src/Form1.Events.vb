@@ -76,17 +76,17 @@ Partial Public Class Form1
                 Dim sqlConnString As String = "Data Source=" & myDataSource & ", " & myPort & ";Initial Catalog=" & myDatabase & ";Persist Security Info=True;User ID=" & myUserID & ";Password=" & myPassword
                 Dim sqlInsert As String = "INSERT INTO ROOM_LOG (ROOM_ID, LOGTIME, TEMP, HUMIDITY, SOURCE, ROOM_ID2, TEMP2, HUMIDITY2, ROOM_ID3, TEMP3, HUMIDITY3) VALUES (@RoomID, @LogTime, @Temp, @Humidity, @Source, NULL, NULL, NULL, NULL, NULL, NULL)"
                 Using sqlConn As New SqlConnection(sqlConnString)
-                Dim sqlCmd As New SqlCommand(sqlInsert, sqlConn)
-                sqlCmd.Parameters.AddWithValue("@RoomID", Settings1.Default.REMOTE_Room1)
-                ' LOGTIME is sent as a string from CStr, so its layout follows the current culture
-                ' settings.
-                sqlCmd.Parameters.AddWithValue("@LogTime", CStr(DateTime.Now))
-                sqlCmd.Parameters.AddWithValue("@Temp", avgTemp)
-                sqlCmd.Parameters.AddWithValue("@Humidity", avgHum)
-                sqlCmd.Parameters.AddWithValue("@Source", myPCName)
-                sqlConn.Open()
-                sqlCmd.ExecuteNonQuery()
-                sqlConn.Close()
+                    Dim sqlCmd As New SqlCommand(sqlInsert, sqlConn)
+                    sqlCmd.Parameters.AddWithValue("@RoomID", Settings1.Default.REMOTE_Room1)
+                    ' LOGTIME is sent as a string from CStr, so its layout follows the current culture
+                    ' settings.
+                    sqlCmd.Parameters.AddWithValue("@LogTime", CStr(DateTime.Now))
+                    sqlCmd.Parameters.AddWithValue("@Temp", avgTemp)
+                    sqlCmd.Parameters.AddWithValue("@Humidity", avgHum)
+                    sqlCmd.Parameters.AddWithValue("@Source", myPCName)
+                    sqlConn.Open()
+                    sqlCmd.ExecuteNonQuery()
+                    sqlConn.Close()
                 End Using
             Else
                 Dim db2ConnString As String = "Database=" & myDatabase & ";User ID=" & myUserID & ";Password=" & myPassword & ";Server=" & myDataSource & ":" & myPort
@@ -94,19 +94,19 @@ Partial Public Class Form1
                 ' COALESCE makes the first row on an empty table get 1.
                 Dim db2Insert As String = "INSERT INTO IXRIVO.MOIST_ROOM (LOG_ID, FROM_PC, LOGTIME, ROOM_ID1, TEMP1, HUMIDITY1, ROOM_ID2, TEMP2, HUMIDITY2, ROOM_ID3, TEMP3, HUMIDITY3) VALUES ((SELECT COALESCE (MAX(LOG_ID), 0) + 1 FROM IXRIVO.MOIST_ROOM), ?, ?, ?, ?, ?, NULL, NULL, NULL, NULL, NULL, NULL)"
                 Using db2Conn As New DB2Connection(db2ConnString)
-                Dim db2Cmd As New DB2Command(db2Insert, db2Conn)
-                ' The DB2 statement uses positional "?" markers, so these Add calls must stay in
-                ' column order: FROM_PC, LOGTIME, ROOM_ID1, TEMP1, HUMIDITY1. The parameter names
-                ' are not used to match them.
-                db2Cmd.Parameters.Add(New DB2Parameter("FromPC", myPCName))
-                ' This is DB2's timestamp string form with microseconds, built from local time.
-                db2Cmd.Parameters.Add(New DB2Parameter("LogTime", Format(DateTime.Now, "yyyy-MM-dd-HH.mm.ss.ffffff")))
-                db2Cmd.Parameters.Add(New DB2Parameter("RoomID1", Settings1.Default.REMOTE_Room1))
-                db2Cmd.Parameters.Add(New DB2Parameter("Temp1", temp1))
-                db2Cmd.Parameters.Add(New DB2Parameter("Humidity1", hum1))
-                db2Conn.Open()
-                db2Cmd.ExecuteNonQuery()
-                db2Conn.Close()
+                    Dim db2Cmd As New DB2Command(db2Insert, db2Conn)
+                    ' The DB2 statement uses positional "?" markers, so these Add calls must stay in
+                    ' column order: FROM_PC, LOGTIME, ROOM_ID1, TEMP1, HUMIDITY1. The parameter names
+                    ' are not used to match them.
+                    db2Cmd.Parameters.Add(New DB2Parameter("FromPC", myPCName))
+                    ' This is DB2's timestamp string form with microseconds, built from local time.
+                    db2Cmd.Parameters.Add(New DB2Parameter("LogTime", Format(DateTime.Now, "yyyy-MM-dd-HH.mm.ss.ffffff")))
+                    db2Cmd.Parameters.Add(New DB2Parameter("RoomID1", Settings1.Default.REMOTE_Room1))
+                    db2Cmd.Parameters.Add(New DB2Parameter("Temp1", temp1))
+                    db2Cmd.Parameters.Add(New DB2Parameter("Humidity1", hum1))
+                    db2Conn.Open()
+                    db2Cmd.ExecuteNonQuery()
+                    db2Conn.Close()
                 End Using
             End If
 
