@@ -1,4 +1,4 @@
-''' <summary>Job 12: alerts, the sensor-error e-mail and the test e-mail, read from the SMTP server's mailbox.</summary>
+''' <summary>Alerts, the sensor-error e-mail and the test e-mail, read from the SMTP server's mailbox.</summary>
 Public Class EmailTests
 
     Private Function Mailing() As Settings1

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5, 7, 8, 9, 15, 16 and 18: relay commands as the relay box stand-in receives them.</summary>
+''' <summary>Relay commands as the relay box stand-in receives them: ports, control, misting, the 4th outlet, Utilities and exit.</summary>
 Public Class RelayTests
 
     ''' <summary>Channel 1 on the first stand-in port, its sensor at the given reading.</summary>

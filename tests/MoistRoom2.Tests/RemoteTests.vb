@@ -1,4 +1,4 @@
-''' <summary>Job 11: readings recorded on the remote server, SQL Server or DB2, read back from PostgreSQL.</summary>
+''' <summary>Readings recorded on the remote server, SQL Server or DB2, read back from PostgreSQL.</summary>
 Public Class RemoteTests
 
     Private Function Remote(ByVal type As String, ByVal port As String) As Settings1

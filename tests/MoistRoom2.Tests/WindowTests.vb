@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 1-4, 6, 10, 13, 14, 15 and 17 through the main window.</summary>
+''' <summary>The main window: start, sensors, limits, files, backup sensors, the message log, Utilities, help and About.</summary>
 Public Class WindowTests
 
     <Fact>
